@@ -133,8 +133,7 @@ Namespace ASP
             grid.CssClass = "CommonTable"
             grid.AutoGenerateColumns = False
             grid.GridLines = GridLines.None
-            Dim width As Unit = New Unit(100.0R, UnitType.Percentage)
-            grid.Width = width
+            grid.Width = New Unit(100.0R, UnitType.Percentage)
             grid.EmptyDataRowStyle.HorizontalAlign = HorizontalAlign.Center
             Return grid
         End Function
